@@ -1,0 +1,138 @@
+Imports Microsoft.Office.Interop.Excel
+Imports System
+Imports System.Data
+Imports Excel = Microsoft.Office.Interop.Excel
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports System.Data.OleDb
+Partial Public Class UserLibrary
+    Inherits System.Windows.Forms.Form
+
+#Region "Category"
+
+    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
+        Dim dset4 = New DataSet
+        Dim str As String
+
+        If ComboBox4.SelectedIndex > -1 Then 'Αν εχει γινει επιλογη
+            ' Quotes are doubled so names with an apostrophe still match; every row with this name
+            ' is removed.
+            str = "DELETE  FROM Category where CatName = '" & ComboBox4.Text.Replace("'", "''") & "'"
+            myConn(str, dset4, 9)
+            If Flag = 1 Then
+                MsgBox("Η Κατηγορία έχει διαγραφεί")
+            ElseIf Flag = 2 Then
+                MsgBox("The Category has been deleted")
+            End If
+
+            ComboBox4.ResetText()
+            ComboBox8.ResetText()
+            TextBox19.ResetText()
+        Else
+            If Flag = 1 Then
+                MessageBox.Show("Παρακαλώ επιλέξτε Κατηγορία", "Επιλογή Κατηγορίας", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Flag = 2 Then
+                MessageBox.Show("Please select Category", "Category selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        End If
+    End Sub
+
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
+        Dim dset4 As DataSet
+        Dim str As String, strr As String
+        Dim strarr(11) As String
+        dset4 = New DataSet
+
+        Dim strk As String = "Select * FROM Category  "
+        Dim table As String = "Category"
+
+        ' A set createflag uses up this click: it is cleared and only the fields are reset, with
+        ' no insert.
+        If createflag = True Then
+            createflag = False
+        Else
+            If validateFields(4) = False Then
+                Exit Sub
+            End If
+
+            If CheckIfsame(dset4, table, TextBox19.Text, strk, 9, 1) = False Then Exit Sub
+
+
+            str = "insert into Category (CatName,ENVTYPE)values (@CatName,@ENVTYPE)"
+
+
+            ' OleDb binds parameters by position, so this must be added before @ENVTYPE to match
+            ' the VALUES order.
+            cmd.Parameters.AddWithValue("@CatName", TextBox19.Text)
+
+            strr = ComboBox8.Text
+
+            ' Greek and English labels map to the same code: Wall 1, Roof 2, Floor 3, Door 4. Any
+            ' other text adds no @ENVTYPE parameter.
+            If strr = "Τοίχος" Or strr = "Wall" Then
+                cmd.Parameters.AddWithValue("@ENVTYPE", 1)
+            ElseIf strr = "Οροφή" Or strr = "Roof" Then
+                cmd.Parameters.AddWithValue("@ENVTYPE", 2)
+            ElseIf strr = "Δάπεδο" Or strr = "Floor" Then
+                cmd.Parameters.AddWithValue("@ENVTYPE", 3)
+            ElseIf strr = "Πόρτα" Or strr = "Door" Then
+                cmd.Parameters.AddWithValue("@ENVTYPE", 4)
+            End If
+
+            myConn(str, dset4, 9)
+            If Flag = 1 Then
+                MessageBox.Show("Έχετε προσθέσει νέα Κατηγορία", "Προσθήκη Κατηγορίας", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Flag = 2 Then
+                MessageBox.Show("You have added a new Category", "Add Category", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+
+        End If
+        ComboBox4.ResetText()
+        ComboBox8.ResetText()
+        TextBox19.ResetText()
+    End Sub
+
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
+        Dim dset6 = New DataSet
+        Dim var As Integer, id As String, strr As String
+        Dim table As String = "category"
+        Dim image_id As Integer = 4
+
+        If validateFields(image_id) = False Then Exit Sub
+
+        strr = ComboBox8.Text
+
+        ' Any other label leaves var at 0, which is written as ENVTYPE.
+        If strr = "Τοίχος" Or strr = "Wall" Then
+            var = 1
+        ElseIf strr = "Οροφή" Or strr = "Roof" Then
+            var = 2
+        ElseIf strr = "Δάπεδο" Or strr = "Floor" Then
+            var = 3
+        ElseIf strr = "Πόρτα" Or strr = "Door" Then
+            var = 4
+        End If
+
+        ' The row is found by its current name before the rename; CInt below throws if this ID is
+        ' not numeric.
+        id = returnID("SELECT ID FROM category WHERE catname = '" & ComboBox4.Text.Replace("'", "''") & "'", 9, "category")
+
+        Dim str As String = "UPDATE category SET Catname = '" & TextBox19.Text.Replace("'", "''") & "', ENVTYPE = " & var & " WHERE  category.ID = " & CInt(id) & ""
+        myConn(str, datasetsearch, 9)
+
+        Call UpdateMessage(ComboBox4, TextBox19)
+
+    End Sub
+
+
+
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
+        Call Button23_Click(sender, e)
+
+    End Sub
+
+
+#End Region
+
+
+End Class

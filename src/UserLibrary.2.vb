@@ -8,6 +8,20 @@ Partial Public Class UserLibrary
 
 #Region " myConn "
 
+    ' Picks the source of the next myConn call: 0 the user library, 1 the working copy strto of a
+    ' project file, 2 the library file in TextBox11, 3 the folder of the text files in ListBox1.
+    Public importflag As Integer
+    ' The working copy of the project file being imported, in the program's iNCT folder.
+    Public strto As String
+    Public rowscount As Integer
+
+    ''' <summary>
+    ''' The program's folder, ending in a backslash.
+    ''' </summary>
+    Public Function App_Path() As String
+        Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c) & "\"
+    End Function
+
     ''' <summary>
     ''' Runs Sqlcomm against the source chosen by importflag and fills one named table of dataset.
     ''' </summary>

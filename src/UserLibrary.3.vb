@@ -311,7 +311,7 @@ Partial Public Class UserLibrary
         TextBox6.ResetText()
         ComboBox6.ResetText()
     End Sub
-    Private Sub UserLibrary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserLibrary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Flag = 1
         Me.TabControl1.TabPages(4).Enabled = False 'Δεν θα πατήσει ποτέ αυτό την καρτέλα,είναι τυπική για να κρατήσει τον κωδικά για την γλώσσα.
     End Sub

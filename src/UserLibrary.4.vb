@@ -526,7 +526,7 @@ Partial Public Class UserLibrary
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         End
     End Sub
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         End
     End Sub
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

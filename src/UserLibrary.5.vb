@@ -131,6 +131,17 @@ Partial Public Class UserLibrary
 
     End Sub
 
+    ''' <summary>
+    ''' Starts the U-value calculator, a separate program in the program's folder.
+    ''' </summary>
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click, Button24.Click, Button25.Click
+        Process.Start(App_Path() & "UValueCalculator.exe")
+    End Sub
+
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
+        End
+    End Sub
+
 
 #End Region
 

@@ -179,7 +179,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If ComboBox7.Text = "" Or ComboBox7.Text = "- Select - " Then
+                If ComboBox7.Text = "" Or ComboBox7.Text = "- Select -" Then
 
                     If Flag = 1 Then
                         MsgBox("Παρακαλώ επιλέξτε Τζάμι")
@@ -189,7 +189,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If ComboBox6.Text = "" Or ComboBox6.Text = "- Select - " Then
+                If ComboBox6.Text = "" Or ComboBox6.Text = "- Select -" Then
 
                     If Flag = 1 Then
                         MsgBox("Παρακαλώ επιλέξτε Είδος επικάλυψης")
@@ -241,7 +241,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If ComboBox13.Text = "" Or ComboBox13.Text = "- Select - " Then
+                If ComboBox13.Text = "" Or ComboBox13.Text = "- Select -" Then
 
                     If Flag = 1 Then
                         MsgBox("Παρακαλώ επιλέξτε τύπο πλαισίου")

@@ -80,7 +80,7 @@ Partial Public Class UserLibrary
         Label25.Text = dataset1.Tables("FormItems").Rows(22)(0)
         Label26.Text = dataset1.Tables("FormItems").Rows(23)(0)
         Label35.Text = dataset1.Tables("FormItems").Rows(21)(0)
-        Label31.Text = dataset1.Tables("FormItems").Rows(24)(0)
+        Label31.Text = dataset1.Tables("FormItems").Rows(25)(0)
         Label27.Text = dataset1.Tables("FormItems").Rows(26)(0)
         Label13.Text = dataset1.Tables("FormItems").Rows(33)(0)
         Label10.Text = dataset1.Tables("FormItems").Rows(34)(0)

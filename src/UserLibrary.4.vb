@@ -1,9 +1,9 @@
 Partial Public Class UserLibrary
     Inherits System.Windows.Forms.Form
 
-    Dim datasetsearch As DataSet
+    Dim datasetsearch As New DataSet
     Dim createflag As Boolean
-    Public cmd As OleDb.OleDbCommand
+    Public cmd As New OleDb.OleDbCommand
     ''' <summary>
     ''' A value of 1 selects Greek texts and 2 selects English. Any other value shows no messages
     ''' and sets no localized labels.

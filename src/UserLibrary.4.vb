@@ -330,6 +330,47 @@ Partial Public Class UserLibrary
         browsing(TextBox11, "mdb", Button14, browseflag)
     End Sub
 
+    ''' <summary>
+    ''' Shows the constructions and glazings of the chosen project file in the import window,
+    ''' read from a working copy in the program's iNCT folder that the window deletes.
+    ''' </summary>
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        strto = App_Path() & "iNCT\" & getFileName(TextBox10.Text.Replace("/", "\"))
+        IO.File.Copy(TextBox10.Text, strto, True)
+        ' The columns come in the order that nctform.Button1_Click reads them.
+        importflag = 1
+        nctform.filldatagridview(nctform.DataGridView1, "SELECT NAME, U_VALUE, TYPE_ENV, CM, METAL_CLADDING, CATEGORY FROM CONSTRUCTION", "CONSTRUCTION", 6)
+        importflag = 1
+        nctform.filldatagridview(nctform.DataGridView2, "SELECT CATEGORY, U_VALUE, TOT_SOL_TRANS, LIG_SOL_TRANS, DIR_SOL_TRANS, NAME, COATING FROM GLASS", "GLASS", 7)
+        nctform.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the constructions and glazings of the user library file in TextBox11 in the import window.
+    ''' </summary>
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        importflag = 2
+        nctform.filldatagridview(nctform.DataGridView1, "SELECT CONSTRUCTION, U_VALUE, [TYPE-ENV], CM1, [METAL-CLADDING], CATEGORY FROM AllConstructionsbyCategory_User", "AllConstructionsbyCategory_User", 1)
+        importflag = 2
+        nctform.filldatagridview(nctform.DataGridView2, "SELECT CATEGORY, U_VALUE, TOT_SOL_TRANS, LIG_SOL_TRANS, DIR_SOL_TRANS, GLAZING, COATING FROM AllGlazingsbyCategory_User", "AllGlazingsbyCategory_User", 3)
+        nctform.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Gathers the rows of the CSV files that ListBox1 lists and writes them as XML beside the
+    ''' project file in TextBox16.
+    ''' </summary>
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+        Dim dataset As New DataSet
+        For Each item As String In ListBox1.Items
+            If item.EndsWith(".csv") Then
+                importflag = 3
+                myConn("SELECT * FROM [" & getFileName(item) & "]", dataset, 8)
+            End If
+        Next
+        dataset.WriteXml(TextBox16.Text.Replace(".nct", ".xml"))
+    End Sub
+
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim constrow As DataSet
         constrow = New DataSet

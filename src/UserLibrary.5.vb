@@ -92,6 +92,31 @@ Partial Public Class UserLibrary
         TextBox19.ResetText()
     End Sub
 
+    ''' <summary>
+    ''' Loads the chosen category into the fields and lists its constructions in DataGridView1.
+    ''' </summary>
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
+        Dim dset4 As New DataSet
+        Dim dset5 As New DataSet
+        Dim envtype As Integer
+
+        cmd.Parameters.AddWithValue("@CatName", ComboBox4.Text)
+        myConn("SELECT * FROM Category WHERE CatName = @CatName", dset4, 9)
+        If dset4.Tables("Category").Rows.Count <> 0 Then
+            TextBox19.Text = dset4.Tables("Category").Rows(0)(1).ToString
+            envtype = Val(dset4.Tables("Category").Rows(0)(2).ToString)
+            ' ComboBox8 lists Wall, Roof, Floor and Door in the current language, so ENVTYPE 1 to 4
+            ' picks its label.
+            If envtype >= 1 And envtype <= 4 Then ComboBox8.Text = ComboBox8.Items(envtype - 1)
+        End If
+
+        cmd.Parameters.AddWithValue("@CATEGORY", ComboBox4.Text)
+        myConn("SELECT CONSTRUCTION, U_VALUE FROM AllConstructionsbyCategory_User WHERE CATEGORY = @CATEGORY", dset5, 1)
+        DataGridView1.DataSource = dset5.Tables("AllConstructionsbyCategory_User")
+
+        createflag = True
+    End Sub
+
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
         Dim dset6 = New DataSet
         Dim var As Integer, id As String, strr As String

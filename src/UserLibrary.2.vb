@@ -120,7 +120,7 @@ Partial Public Class UserLibrary
 
         'separate the path into file name parts based on backslash
         Dim str() As String
-        str = szPath.Split("\\")
+        str = szPath.Split("\"c)
 
         'return just the file name
         Return str(str.Length - 1)

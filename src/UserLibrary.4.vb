@@ -394,7 +394,7 @@ Partial Public Class UserLibrary
         Select Case ComboBox13.Text
             Case "Αλουμίνιο", "Aluminium"
                 materialID = 4
-            Case "Μαλακό Ξύλο", "Softwood"
+            Case "Μαλακό Ξύλο", "Softwood", "Μαλακό ξύλο"
                 materialID = 1
             Case "Σκληρό Ξύλο", "Hardwood"
                 materialID = 2
@@ -536,11 +536,11 @@ Partial Public Class UserLibrary
         id = returnID("SELECT ID FROM AllGlazingsbyCategory_User WHERE GLAZING = '" & SqlText(ComboBox5.Text) & "'", 3, "AllGlazingsbyCategory_User")
         ' An unmatched coating label writes COATING_ID 0.
         Select Case ComboBox6.Text
-            Case "Καθαρό", "Uncoated, clear"
+            Case "Καθαρό", "Uncoated, clear", "Uncoated, Clear"
                 GlassTypeID = 1
-            Case "Σκιασμένο", "Tinted"
+            Case "Σκιασμένο", "σκιασμένο", "Tinted"
                 GlassTypeID = 2
-            Case "Ανακλώμενο", "Reflectance, low-emissivity"
+            Case "Ανακλώμενο", "Reflectance, low-emissivity", "Ανάκλαση", "Reflectance, low emissivity"
                 GlassTypeID = 3
         End Select
 

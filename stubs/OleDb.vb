@@ -10,7 +10,8 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
-        Private ReadOnly source As String
+        ' The library file, or with a text source the folder of the text files.
+        Friend ReadOnly Source As String
         Friend ReadOnly TextSource As Boolean
         Friend Sqlite As SqliteConnection
         Private connectionState As ConnectionState = ConnectionState.Closed
@@ -18,7 +19,7 @@ Namespace Global.System.Data.OleDb
         Public Sub New(ByVal connectionString As String)
             Dim builder As New DbConnectionStringBuilder()
             builder.ConnectionString = connectionString
-            source = CStr(builder("Data Source")).Replace("\", "/")
+            Source = CStr(builder("Data Source")).Replace("\", "/")
             TextSource = builder.ContainsKey("Extended Properties") AndAlso CStr(builder("Extended Properties")).StartsWith("Text")
         End Sub
 
@@ -28,19 +29,13 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Friend ReadOnly Property Folder As String
-            Get
-                Return source
-            End Get
-        End Property
-
         ' As the real provider, a missing file or folder fails to open and nothing is created.
         Public Sub Open()
             If TextSource Then
-                If Not IO.Directory.Exists(source) Then Throw New IO.DirectoryNotFoundException(source)
+                If Not IO.Directory.Exists(Source) Then Throw New IO.DirectoryNotFoundException(Source)
             Else
-                If Not IO.File.Exists(source) Then Throw New IO.FileNotFoundException("Could not find file", source)
-                Sqlite = New SqliteConnection("Data Source=" & source)
+                If Not IO.File.Exists(Source) Then Throw New IO.FileNotFoundException("Could not find file", Source)
+                Sqlite = New SqliteConnection("Data Source=" & Source)
                 Sqlite.Open()
             End If
             connectionState = ConnectionState.Open
@@ -79,7 +74,7 @@ Namespace Global.System.Data.OleDb
         ' Runs any statement; the named table is filled when rows come back.
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
             Dim connection As OleDbConnection = SelectCommand.Connection
-            If connection.TextSource Then Return FillFromText(dataSet, srcTable, connection.Folder)
+            If connection.TextSource Then Return FillFromText(dataSet, srcTable, connection.Source)
             Using command As New SqliteCommand(SelectCommand.CommandText, connection.Sqlite)
                 ' The n-th placeholder outside quoted text takes the n-th value; a missing value fails.
                 Dim names As MatchCollection = Regex.Matches(Regex.Replace(SelectCommand.CommandText, "'[^']*'", ""), "@\w+")

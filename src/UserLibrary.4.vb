@@ -203,7 +203,7 @@ Partial Public Class UserLibrary
                     ComboBox6.Text = "Reflectance, low-emissivity"
                 End If
         End Select
-        ' Stored category strings are matched exactly, including the TRIBLE spelling.
+        ' Stored category strings are matched exactly.
         Select Case myArr(7)
             Case "SINGLE"
                 If Flag = 1 Then
@@ -217,7 +217,7 @@ Partial Public Class UserLibrary
                 ElseIf Flag = 2 Then
                     ComboBox7.Text = "DOUBLE"
                 End If
-            Case "TRIBLE"
+            Case "TRIPLE"
                 If Flag = 1 Then
                     ComboBox7.Text = "Τριπλό"
                 ElseIf Flag = 2 Then

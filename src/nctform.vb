@@ -239,15 +239,15 @@ Public Class nctform
                         ' is stored, with IDs 1 to 3. Any other text adds neither coating
                         ' parameter.
                         Select Case result2(i2, 7)
-                            Case "Καθαρό", "Uncoated, clear"
+                            Case "Καθαρό", "Uncoated, clear", "Uncoated, Clear"
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATING", "Uncoated, clear")
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATINGID", 1)
 
-                            Case "σκιασμένο", "Tinted"
+                            Case "Σκιασμένο", "σκιασμένο", "Tinted"
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATING", "Tinted")
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATINGID", 2)
 
-                            Case "Ανακλώμενο", "Reflectance, low-emissivity"
+                            Case "Ανακλώμενο", "Reflectance, low-emissivity", "Ανάκλαση", "Reflectance, low emissivity"
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATING", "Reflectance, low-emissivity")
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATINGID", 3)
 

@@ -36,7 +36,7 @@ Public Class ImportTests
         Dim other As String = Path.Combine(TempDir, "other.mdb")
         File.Copy(LibraryFile, other)
         Execute(other, "INSERT INTO AllConstructionsbyCategory_User (CATEGORY, CONSTRUCTION, U_VALUE, [TYPE-ENV], CM1, CM2, [METAL-CLADDING]) VALUES ('Roofs', 'Tiled roof', 0.25, 2, 50, 50, 0);" &
-                "INSERT INTO AllGlazingsbyCategory_User (GLAZING, U_VALUE, TOT_SOL_TRANS, LIG_SOL_TRANS, DIR_SOL_TRANS, CATEGORY, COATING, COATING_ID) VALUES ('Triple', 0.9, 0.5, 0.6, 0.4, 'TRIPLE', 'Tinted', 2);")
+                "INSERT INTO AllGlazingsbyCategory_User (GLAZING, U_VALUE, TOT_SOL_TRANS, LIG_SOL_TRANS, DIR_SOL_TRANS, CATEGORY, COATING, COATING_ID) VALUES ('Triple', 0.9, 0.5, 0.6, 0.4, 'TRIPLE', 'Σκιασμένο', 2);")
         Form.TextBox11.Text = other
         Raise(Form.Button14, "Click")
         TickFirstRowsAndImport()

@@ -12,9 +12,9 @@ Public Class TabsTests
         Raise(Form.Button2, "Click")
     End Sub
 
-    Private Sub AddGlazing(ByVal name As String)
+    Private Sub AddGlazing(ByVal name As String, ByVal glassType As String)
         Form.TextBox8.Text = name
-        Form.ComboBox7.Text = "Διπλό"
+        Form.ComboBox7.Text = glassType
         Form.ComboBox6.Text = "Καθαρό"
         Form.TextBox5.Text = "2.8"
         Form.TextBox7.Text = "0.7"
@@ -55,8 +55,8 @@ Public Class TabsTests
 
     <Fact>
     Public Sub GlazingsAddListLoadUpdateDelete()
-        AddGlazing("Glass A")
-        AddGlazing("Glass B")
+        AddGlazing("Glass A", "Διπλό")
+        AddGlazing("Glass B", "Τριπλό")
         Form.Flag = 1
         Pick(Form.ComboBox5, "Glass A")
         Form.Flag = 0
@@ -67,7 +67,10 @@ Public Class TabsTests
         Form.TextBox6.Text = "changed"
         Raise(Form.Button7, "Click")
 
+        Form.Flag = 1
         Pick(Form.ComboBox5, "Glass B")
+        Form.Flag = 0
+        Assert.Equal("Τριπλό", Form.ComboBox7.Text)
         Raise(Form.Button5, "Click")
         Assert.Equal({"1|Glass A2||1.9|0.7|0.8|1|Διπλό|Ανάκλαση|3"}, Rows("SELECT * FROM AllGlazingsbyCategory_User"))
         Assert.Equal({"changed|1"}, Rows("SELECT Description, GlassID FROM Description"))

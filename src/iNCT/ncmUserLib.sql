@@ -28,7 +28,7 @@ INSERT INTO FormItems VALUES (18, 'Είδος επικάλυψης:', 'Coating t
 INSERT INTO FormItems VALUES (19, 'Ηλιακό-T', 'Solar-T');
 INSERT INTO FormItems VALUES (20, 'Ηλιακό-L', 'Solar-L');
 INSERT INTO FormItems VALUES (21, 'Επιλογή Πλαισίου:', 'Select Frame:');
-INSERT INTO FormItems VALUES (22, 'Επιλογή υφιστάμενης εργασίας ISBEM', 'Select an existing project');
+INSERT INTO FormItems VALUES (22, 'Επιλογή υφιστάμενης εργασίας', 'Select an existing project');
 INSERT INTO FormItems VALUES (23, '(αρχείο NCT)', '(NCT file)');
 INSERT INTO FormItems VALUES (24, 'Εισαγωγή δεδομένων από αρχείο NCT', 'Import data from an NCT file');
 INSERT INTO FormItems VALUES (25, 'Επιλογή αρχείου βιβλιοθήκης για εισαγωγή', 'Select a library file to import');

@@ -14,10 +14,10 @@ Public Class StartTests
     <Fact>
     Public Sub ChoosingEnglishThenGreekHelpLeavesTheGreekHelpFiles()
         Form.RadioButton2.Checked = True
-        Assert.Contains("English", File.ReadAllText(Path.Combine(Folder, "iSBEM.hlp")))
+        Assert.Contains("English", File.ReadAllText(Directory.GetFiles(Folder, "*.hlp").Single()))
         Form.RadioButton1.Checked = True
-        Assert.Contains("Greek", File.ReadAllText(Path.Combine(Folder, "iSBEM.hlp")))
-        Assert.Contains("Greek", File.ReadAllText(Path.Combine(Folder, "iSBEM.cnt")))
+        Assert.Contains("Greek", File.ReadAllText(Directory.GetFiles(Folder, "*.hlp").Single()))
+        Assert.Contains("Greek", File.ReadAllText(Directory.GetFiles(Folder, "*.cnt").Single()))
     End Sub
 
     <Fact>

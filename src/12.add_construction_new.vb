@@ -46,8 +46,8 @@ Partial Public Class UserLibrary
 
             'CONSTRUCTION,U_VALUE,CATEGORY,[TYPE-ENV],CM1,CM2,[METAL-CLADDING]
             cmd.Parameters.AddWithValue("@CONSTRUCTION", TextBox1.Text)
-            ' CDbl throws on text that is not a number in the current culture. validateFields only
-            ' checks that the box is not empty.
+            ' CDbl reads the number in the current culture. validateFields has already refused
+            ' text that is not a number.
             cmd.Parameters.AddWithValue("@UVALUE", CDbl(TextBox4.Text))
             cmd.Parameters.AddWithValue("@CATEGORY", ComboBox3.Text)
             'εξασφαλίζει ισότητα είτε η κατασκευή είναι Ελληνική είτε Αγγλική
@@ -63,6 +63,9 @@ Partial Public Class UserLibrary
                     cmd.Parameters.AddWithValue("@TYPEENV", 3)
                 Case "Πόρτα", "Door"
                     cmd.Parameters.AddWithValue("@TYPEENV", 4)
+                Case Else
+                    ' Other text is stored as 0, as the update does.
+                    cmd.Parameters.AddWithValue("@TYPEENV", 0)
             End Select
             cmd.Parameters.AddWithValue("@CM1", CDbl(TextBox2.Text))
             cmd.Parameters.AddWithValue("@CM2", CDbl(TextBox2.Text))
@@ -137,7 +140,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If TextBox4.Text = "" Then
+                If Not IsNumeric(TextBox4.Text) Then
 
                     If Flag = 1 Then
                         MsgBox("Το πεδίο  " & Label5.Text & " είναι υποχρεωτικό")
@@ -147,7 +150,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If TextBox2.Text = "" Then
+                If Not IsNumeric(TextBox2.Text) Then
 
                     If Flag = 1 Then
                         MsgBox("Tο πεδίο  " & Label6.Text & " είναι υποχρεωτικό")
@@ -199,7 +202,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If TextBox5.Text = "" Then
+                If Not IsNumeric(TextBox5.Text) Then
 
                     If Flag = 1 Then
                         MsgBox("Tο πεδίο  " & Label17.Text & " είναι υποχρεωτικό")
@@ -209,7 +212,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If TextBox7.Text = "" Then
+                If Not IsNumeric(TextBox7.Text) Then
 
                     If Flag = 1 Then
                         MsgBox("Tο πεδίο  " & Label20.Text & " είναι υποχρεωτικό")
@@ -219,7 +222,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If TextBox9.Text = "" Then
+                If Not IsNumeric(TextBox9.Text) Then
 
                     If Flag = 1 Then
                         MsgBox("Tο πεδίο  " & Label19.Text & " είναι υποχρεωτικό")
@@ -251,7 +254,7 @@ Partial Public Class UserLibrary
                     Exit Function
                 End If
 
-                If TextBox12.Text = "" Then
+                If Not IsNumeric(TextBox12.Text) Then
 
                     If Flag = 1 Then
                         MsgBox("Tο πεδίο  " & Label29.Text & " είναι υποχρεωτικό")
@@ -558,10 +561,14 @@ Partial Public Class UserLibrary
 
 
         Catch e As Exception
-            ' Any error, such as a missing help file, is written only to the console, and the user
-            ' sees no message.
+            ' Any error, such as a missing help file, is written to the console and shown.
             Console.WriteLine("Double copying is not allowed, " & _
                 "which was not expected.")
+            If Flag = 1 Then
+                MsgBox("Σφάλμα: " & e.Message)
+            ElseIf Flag = 2 Then
+                MsgBox("Error: " & e.Message)
+            End If
 
         End Try
 

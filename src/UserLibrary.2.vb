@@ -24,8 +24,9 @@ Partial Public Class UserLibrary
 
     ''' <summary>
     ''' Runs Sqlcomm against the source chosen by importflag and fills one named table of dataset.
+    ''' Returns False when the statement failed.
     ''' </summary>
-    Public Sub myConn(ByVal Sqlcomm As String, ByVal dataset As DataSet, ByVal result As Integer)
+    Public Function myConn(ByVal Sqlcomm As String, ByVal dataset As DataSet, ByVal result As Integer) As Boolean
 
         Dim strConnection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path() & "iNCT\ncmUserLib.mdb"
 
@@ -42,14 +43,14 @@ Partial Public Class UserLibrary
                 ' The text driver takes the folder as its data source, and the query names the
                 ' file. Example: "C:\data\a.txt" becomes "C:\data". HDR=No makes the first line a
                 ' data row.
-                strConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & string2 & ";Extended Properties=""Text;HDR=No;FMT=Delimited\"""
+                strConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & string2 & ";Extended Properties=""Text;HDR=No;FMT=Delimited"""
 
         End Select
 
         Dim objConn As New OleDbConnection(strConnection)
         Dim objCmd As New OleDbDataAdapter
-        ' Every exception is swallowed here, so callers get no error and must check the tables
-        ' themselves.
+        ' A failure is shown, the connection closed and the parameters dropped, and False goes
+        ' back to the caller.
         Try
             ' A folder import (flag 3) keeps the existing rows, so successive text files add to
             ' the same tables.
@@ -103,11 +104,19 @@ Partial Public Class UserLibrary
             objConn.Close()
             objConn = Nothing
             objCmd = Nothing
+            Return True
         Catch e As Exception
-
+            cmd.Dispose()
+            objConn.Close()
+            If Flag = 1 Then
+                MsgBox("Σφάλμα: " & e.Message)
+            ElseIf Flag = 2 Then
+                MsgBox("Error: " & e.Message)
+            End If
+            Return False
         End Try
 
-    End Sub
+    End Function
 
 #End Region
 

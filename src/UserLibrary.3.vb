@@ -244,7 +244,8 @@ Partial Public Class UserLibrary
 
 
             ' Parameters go onto the shared cmd before myConn runs the INSERT that names them.
-            ' CDbl converts with the current culture and throws on text that is not a number.
+            ' CDbl converts with the current culture; validateFields has refused text that is not
+            ' a number.
             cmd.Parameters.AddWithValue("@GLAZING", TextBox8.Text)
             cmd.Parameters.AddWithValue("@UVALUE", CDbl(TextBox5.Text))
             cmd.Parameters.AddWithValue("@TOTSOLTRANS", CDbl(TextBox7.Text))
@@ -263,7 +264,9 @@ Partial Public Class UserLibrary
                     cmd.Parameters.AddWithValue("@CATEGORY", "QUADRUPLE")
                 Case "Άλλο", "OTHER / SPECIALIST", "Other"
                     cmd.Parameters.AddWithValue("@CATEGORY", "OTHER / SPECIALIST")
-
+                Case Else
+                    ' Other text is stored as typed, as the update does.
+                    cmd.Parameters.AddWithValue("@CATEGORY", ComboBox7.Text)
             End Select
 
             ' COATING_ID follows the coating: clear is 1, tinted is 2, reflective is 3.
@@ -277,6 +280,9 @@ Partial Public Class UserLibrary
                 Case "Ανακλώμενο", "Reflectance, low-emissivity", "Ανάκλαση", "Reflectance, low emissivity"
                     cmd.Parameters.AddWithValue("@COATING", "Reflectance, low-emissivity")
                     cmd.Parameters.AddWithValue("@COATINGID", 3)
+                Case Else
+                    cmd.Parameters.AddWithValue("@COATING", ComboBox6.Text)
+                    cmd.Parameters.AddWithValue("@COATINGID", 0)
             End Select
             sqlcommand = "INSERT INTO AllGlazingsbyCategory_User(GLAZING,U_VALUE,TOT_SOL_TRANS,LIG_SOL_TRANS,DIR_SOL_TRANS,CATEGORY , COATING, COATING_ID) Values (@GLAZING,@UVALUE,@TOTSOLTRANS,@LIGSOLTRANS,@DIRSOLTRANS,@CATEGORY , @COATING, @COATINGID)"
             myConn(sqlcommand, dataset1, thecase)
@@ -347,8 +353,8 @@ Partial Public Class UserLibrary
             cmd.Parameters.AddWithValue("@UVALUE", CDbl(TextBox12.Text))
 
             ' The stored ID comes from the text, not from the list position: "Aluminium" is item 0
-            ' in ComboBox13 but stores MATERIAL_ID 4. Text that matches no case adds neither
-            ' @MATERIAL nor @MATERIALID.
+            ' in ComboBox13 but stores MATERIAL_ID 4. Text that matches no case is stored as
+            ' typed with MATERIAL_ID 0, as the update does.
             Select Case ComboBox13.Text
                 Case "Μαλακό Ξύλο", "Softwood", "Μαλακό ξύλο"
                     cmd.Parameters.AddWithValue("@MATERIAL", "Softwood")
@@ -369,6 +375,9 @@ Partial Public Class UserLibrary
                 Case "Άλλο", "Other"
                     cmd.Parameters.AddWithValue("@MATERIAL", "Other")
                     cmd.Parameters.AddWithValue("@MATERIALID", 6)
+                Case Else
+                    cmd.Parameters.AddWithValue("@MATERIAL", ComboBox13.Text)
+                    cmd.Parameters.AddWithValue("@MATERIALID", 0)
             End Select
 
             myConn(sqlcommand, dataset, thecase)

@@ -384,9 +384,16 @@ Partial Public Class UserLibrary
         If validateFields(datasetnum) = False Then
             Exit Sub
         End If
-        ' returnID gives an empty string when no frame has this name, and CInt("") below then
-        ' throws before any update runs.
+        ' returnID gives an empty string when no frame has this name, and then nothing is written.
         id = returnID("SELECT ID FROM AllFrames_User WHERE FRAME = '" & SqlText(ComboBox14.Text) & "'", 2, "AllFrames_User")
+        If id = "" Then
+            If Flag = 1 Then
+                MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Flag = 2 Then
+                MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            Exit Sub
+        End If
 
 
         ' Labels in either language give the same MATERIAL_ID. A label not listed here leaves
@@ -408,11 +415,12 @@ Partial Public Class UserLibrary
 
         End Select
 
+        ' Str writes the numbers with a point whatever the culture, as SQL reads them.
         updateFrametoFrame = "UPDATE AllFrames_User" _
                         & " SET FRAME = '" & SqlText(TextBox14.Text) & "'," _
                         & " MATERIAL = '" & SqlText(ComboBox13.Text) & "'," _
                        & " MATERIAL_ID = " & materialID & "," _
-                        & " U_VALUE = " & CDbl(TextBox12.Text) & "" _
+                        & " U_VALUE = " & Str(CDbl(TextBox12.Text)) & "" _
                         & "  WHERE  AllFrames_User.ID = " & CInt(id) & ""
         myConn(updateFrametoFrame, datasetsearch, 2)
 
@@ -438,6 +446,14 @@ Partial Public Class UserLibrary
         End If
 
         id = returnID("SELECT ID FROM AllConstructionsbyCategory_User WHERE CONSTRUCTION = '" & SqlText(ComboBox1.Text) & "'", 1, "AllConstructionsbyCategory_User")
+        If id = "" Then
+            If Flag = 1 Then
+                MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Flag = 2 Then
+                MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            Exit Sub
+        End If
         ' Both the Greek and English labels map to the same TYPE-ENV code. An unmatched label
         ' writes 0.
         Select Case ComboBox2.Text
@@ -460,13 +476,14 @@ Partial Public Class UserLibrary
             CLCst = 0
         End If
 
+        ' Str writes the numbers with a point whatever the culture, as SQL reads them.
         updateConstrutionStr = "UPDATE AllConstructionsbyCategory_User" _
                         & " SET CONSTRUCTION = '" & SqlText(TextBox1.Text) & "'," _
                         & " CATEGORY = '" & SqlText(ComboBox3.Text) & "'," _
-                       & " U_VALUE = " & CDbl(TextBox4.Text) & "," _
+                       & " U_VALUE = " & Str(CDbl(TextBox4.Text)) & "," _
                         & " [TYPE-ENV] = " & ENVTypeID & "," _
-                        & " CM1 = " & CDbl(TextBox2.Text) & "," _
-                        & " CM2 = " & CDbl(TextBox2.Text) & "," _
+                        & " CM1 = " & Str(CDbl(TextBox2.Text)) & "," _
+                        & " CM2 = " & Str(CDbl(TextBox2.Text)) & "," _
                         & " [METAL-CLADDING] = " & CLCst & "" _
                         & "  WHERE  AllConstructionsbyCategory_User.ID = " & CInt(id) & ""
         myConn(updateConstrutionStr, constrow, 1)
@@ -534,6 +551,14 @@ Partial Public Class UserLibrary
         End If
 
         id = returnID("SELECT ID FROM AllGlazingsbyCategory_User WHERE GLAZING = '" & SqlText(ComboBox5.Text) & "'", 3, "AllGlazingsbyCategory_User")
+        If id = "" Then
+            If Flag = 1 Then
+                MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Flag = 2 Then
+                MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            Exit Sub
+        End If
         ' An unmatched coating label writes COATING_ID 0.
         Select Case ComboBox6.Text
             Case "Καθαρό", "Uncoated, clear", "Uncoated, Clear"
@@ -544,11 +569,12 @@ Partial Public Class UserLibrary
                 GlassTypeID = 3
         End Select
 
+        ' Str writes the numbers with a point whatever the culture, as SQL reads them.
         updateConstrutionStr = "UPDATE AllGlazingsbyCategory_User" _
                         & " SET GLAZING = '" & SqlText(TextBox8.Text) & "'," _
-                        & " U_VALUE = " & CDbl(TextBox5.Text) & "," _
-                       & " TOT_SOL_TRANS = " & CDbl(TextBox7.Text) & "," _
-                        & " LIG_SOL_TRANS = " & CDbl(TextBox9.Text) & "," _
+                        & " U_VALUE = " & Str(CDbl(TextBox5.Text)) & "," _
+                       & " TOT_SOL_TRANS = " & Str(CDbl(TextBox7.Text)) & "," _
+                        & " LIG_SOL_TRANS = " & Str(CDbl(TextBox9.Text)) & "," _
                         & " COATING = '" & SqlText(ComboBox6.Text) & "', COATING_ID = " & GlassTypeID & "," _
                         & " CATEGORY = '" & SqlText(ComboBox7.Text) & "'" _
                         & " WHERE  AllGlazingsbyCategory_User.ID = " & CInt(id) & ""

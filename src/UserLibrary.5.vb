@@ -68,7 +68,7 @@ Partial Public Class UserLibrary
             strr = ComboBox8.Text
 
             ' Greek and English labels map to the same code: Wall 1, Roof 2, Floor 3, Door 4. Any
-            ' other text adds no @ENVTYPE parameter.
+            ' other text is stored as 0, as the update does.
             If strr = "Τοίχος" Or strr = "Wall" Then
                 cmd.Parameters.AddWithValue("@ENVTYPE", 1)
             ElseIf strr = "Οροφή" Or strr = "Roof" Then
@@ -77,6 +77,8 @@ Partial Public Class UserLibrary
                 cmd.Parameters.AddWithValue("@ENVTYPE", 3)
             ElseIf strr = "Πόρτα" Or strr = "Door" Then
                 cmd.Parameters.AddWithValue("@ENVTYPE", 4)
+            Else
+                cmd.Parameters.AddWithValue("@ENVTYPE", 0)
             End If
 
             myConn(str, dset4, 9)
@@ -138,9 +140,17 @@ Partial Public Class UserLibrary
             var = 4
         End If
 
-        ' The row is found by its current name before the rename; CInt below throws if this ID is
-        ' not numeric.
+        ' The row is found by its current name before the rename. With no such row nothing is
+        ' written.
         id = returnID("SELECT ID FROM category WHERE catname = '" & ComboBox4.Text.Replace("'", "''") & "'", 9, "category")
+        If id = "" Then
+            If Flag = 1 Then
+                MessageBox.Show("Παρακαλώ επιλέξτε Κατηγορία", "Επιλογή Κατηγορίας", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Flag = 2 Then
+                MessageBox.Show("Please select Category", "Category selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            Exit Sub
+        End If
 
         Dim str As String = "UPDATE category SET Catname = '" & TextBox19.Text.Replace("'", "''") & "', ENVTYPE = " & var & " WHERE  category.ID = " & CInt(id) & ""
         myConn(str, datasetsearch, 9)

@@ -135,7 +135,6 @@ Public Class nctform
 
 
                 If iffexist = True Then
-                    all = True
 
                     Dim addnewcomm As String
 
@@ -151,7 +150,7 @@ Public Class nctform
                         UserLibrary.cmd.Parameters.AddWithValue("@CATEGORY", result(i, 6))
 
                         ' The string is compared against the numbers 1 to 4. Any other value adds
-                        ' no @TYPEENV parameter.
+                        ' no @TYPEENV parameter, so the insert fails and the row is skipped.
                         Select Case result(i, 3)
                             Case 1
                                 UserLibrary.cmd.Parameters.AddWithValue("@TYPEENV", 1)
@@ -175,7 +174,7 @@ Public Class nctform
                         End If
 
 
-                        Call UserLibrary.myConn(constring1a, ds, 1)
+                        If Not UserLibrary.myConn(constring1a, ds, 1) Then Continue For
                         ' The category name in column 6 is added to Category only when this check
                         ' returns True, in the same way as the construction check.
                         Dim categcheck As Boolean = UserLibrary.CheckIfsame(ds, "category", result(i, 6), constring100, 9, 1)
@@ -190,8 +189,10 @@ Public Class nctform
                         End If
 
                     Catch ex As Exception
-
+                        SkipRow(ex)
+                        Continue For
                     End Try
+                    all = True
                     Dim check As String
                     check = "Select MAX(ID) from AllConstructionsbyCategory_User "
                     Call UserLibrary.myConn(check, ds, 1)
@@ -222,7 +223,6 @@ Public Class nctform
                 ' GLAZING.
                 Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllGlazingsbyCategory_User", result2(i2, 6), constring2, del2, 1)
                 If iffexist = True Then
-                    all = True
                     Dim addnewcomm As String
                     Try
 
@@ -237,7 +237,7 @@ Public Class nctform
 
                         ' The Greek or the English label is accepted, but only the English label
                         ' is stored, with IDs 1 to 3. Any other text adds neither coating
-                        ' parameter.
+                        ' parameter, so the insert fails and the row is skipped.
                         Select Case result2(i2, 7)
                             Case "Καθαρό", "Uncoated, clear", "Uncoated, Clear"
                                 UserLibrary.cmd.Parameters.AddWithValue("@COATING", "Uncoated, clear")
@@ -253,10 +253,12 @@ Public Class nctform
 
                         End Select
 
-                        Call UserLibrary.myConn(constringa, ds, 3)
+                        If Not UserLibrary.myConn(constringa, ds, 3) Then Continue For
                     Catch ex As Exception
-
+                        SkipRow(ex)
+                        Continue For
                     End Try
+                    all = True
 
                     Dim check As String
 
@@ -284,8 +286,8 @@ Public Class nctform
                 MessageBox.Show("Please select constructions to import", "Add Construction", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
-            ' all is set only when at least one ticked item reached the insert step. When every
-            ' ticked item is rejected by the check, no message is shown.
+            ' all is set only when at least one ticked item was inserted. When every ticked item
+            ' is rejected by the check or fails, no message is shown.
             If all Then
                 If UserLibrary.Flag = 1 Then
                     MessageBox.Show("Οι επιλεγμένες κατασκευές  έχουν προστεθεί στη βιβλιοθήκη κατασκευών", "Προσθήκη κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -297,6 +299,19 @@ Public Class nctform
             End If
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' A ticked row with a value that can't be read is left out: its parameters are dropped and
+    ''' the error is shown.
+    ''' </summary>
+    Private Sub SkipRow(ByVal ex As Exception)
+        UserLibrary.cmd.Dispose()
+        If UserLibrary.Flag = 1 Then
+            MsgBox("Σφάλμα: " & ex.Message)
+        ElseIf UserLibrary.Flag = 2 Then
+            MsgBox("Error: " & ex.Message)
+        End If
     End Sub
 
     Private Sub nctform_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

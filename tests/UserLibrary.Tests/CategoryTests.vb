@@ -27,6 +27,8 @@ Public Class CategoryTests
 
         Form.TextBox19.Text = "External walls"
         Raise(Form.Button29, "Click")
+        Form.ComboBox4.Text = "No such category"
+        Raise(Form.Button29, "Click")
         Pick(Form.ComboBox4, "Roofs")
         Raise(Form.Button31, "Click")
         Assert.Equal({"External walls|1"}, Rows("SELECT CatName, ENVTYPE FROM Category"))

@@ -31,6 +31,17 @@ Public MustInherit Class LibraryTest
         GetType(Control).GetMethod("On" & eventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
+    ' Raises the event under the Greek culture, whose decimal separator is the comma.
+    Protected Shared Sub RaiseInGreek(ByVal control As Control, ByVal eventName As String)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("el-GR")
+        Try
+            Raise(control, eventName)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     Protected Shared Sub Pick(ByVal combo As ComboBox, ByVal item As String)
         Raise(combo, "MouseHover")
         combo.SelectedIndex = combo.Items.IndexOf(item)

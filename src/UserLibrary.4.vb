@@ -203,33 +203,33 @@ Partial Public Class UserLibrary
                     ComboBox6.Text = "Reflectance, low-emissivity"
                 End If
         End Select
-        ' Stored category strings are matched exactly.
+        ' Stored category codes are matched exactly, as are the labels that the update stores.
         Select Case myArr(7)
-            Case "SINGLE"
+            Case "SINGLE", "Μονό", "Single"
                 If Flag = 1 Then
                     ComboBox7.Text = "Μονό"
                 ElseIf Flag = 2 Then
                     ComboBox7.Text = "SINGLE"
                 End If
-            Case "DOUBLE"
+            Case "DOUBLE", "Διπλό", "Douple"
                 If Flag = 1 Then
                     ComboBox7.Text = "Διπλό"
                 ElseIf Flag = 2 Then
                     ComboBox7.Text = "DOUBLE"
                 End If
-            Case "TRIPLE"
+            Case "TRIPLE", "Τριπλό", "TRIBLE", "Triple"
                 If Flag = 1 Then
                     ComboBox7.Text = "Τριπλό"
                 ElseIf Flag = 2 Then
                     ComboBox7.Text = "TRIBLE"
                 End If
-            Case "QUADRUPLE"
+            Case "QUADRUPLE", "Τετραπλό", "Quadruple"
                 If Flag = 1 Then
                     ComboBox7.Text = "Τετραπλό"
                 ElseIf Flag = 2 Then
                     ComboBox7.Text = "QUADRUPLE"
                 End If
-            Case "OTHER / SPECIALIST"
+            Case "OTHER / SPECIALIST", "Άλλο", "Other"
                 If Flag = 1 Then
                     ComboBox7.Text = "Άλλο"
                 ElseIf Flag = 2 Then

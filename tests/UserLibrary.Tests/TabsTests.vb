@@ -75,8 +75,11 @@ Public Class TabsTests
 
         Form.Flag = 1
         Pick(Form.ComboBox5, "Glass B")
-        Form.Flag = 0
         Assert.Equal("Τριπλό", Form.ComboBox7.Text)
+        Pick(Form.ComboBox5, "Glass A2")
+        Assert.Equal("Διπλό", Form.ComboBox7.Text)
+        Pick(Form.ComboBox5, "Glass B")
+        Form.Flag = 0
         Raise(Form.Button5, "Click")
         Assert.Equal({"1|Glass A2||1.9|0.7|0.8|1|Διπλό|Ανάκλαση|3"}, Rows("SELECT * FROM AllGlazingsbyCategory_User"))
         Assert.Equal({"changed|1"}, Rows("SELECT Description, GlassID FROM Description"))

@@ -564,11 +564,7 @@ Partial Public Class UserLibrary
             ' Any error, such as a missing help file, is written to the console and shown.
             Console.WriteLine("Double copying is not allowed, " & _
                 "which was not expected.")
-            If Flag = 1 Then
-                MsgBox("Σφάλμα: " & e.Message)
-            ElseIf Flag = 2 Then
-                MsgBox("Error: " & e.Message)
-            End If
+            ShowError(e)
 
         End Try
 

@@ -108,15 +108,22 @@ Partial Public Class UserLibrary
         Catch e As Exception
             cmd.Dispose()
             objConn.Close()
-            If Flag = 1 Then
-                MsgBox("Σφάλμα: " & e.Message)
-            ElseIf Flag = 2 Then
-                MsgBox("Error: " & e.Message)
-            End If
+            ShowError(e)
             Return False
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Shows the error in the language that Flag picks.
+    ''' </summary>
+    Public Sub ShowError(ByVal e As Exception)
+        If Flag = 1 Then
+            MsgBox("Σφάλμα: " & e.Message)
+        ElseIf Flag = 2 Then
+            MsgBox("Error: " & e.Message)
+        End If
+    End Sub
 
 #End Region
 

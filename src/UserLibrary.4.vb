@@ -386,14 +386,7 @@ Partial Public Class UserLibrary
         End If
         ' returnID gives an empty string when no frame has this name, and then nothing is written.
         id = returnID("SELECT ID FROM AllFrames_User WHERE FRAME = '" & SqlText(ComboBox14.Text) & "'", 2, "AllFrames_User")
-        If id = "" Then
-            If Flag = 1 Then
-                MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf Flag = 2 Then
-                MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
-            Exit Sub
-        End If
+        If NotFound(id) Then Exit Sub
 
 
         ' Labels in either language give the same MATERIAL_ID. A label not listed here leaves
@@ -446,14 +439,7 @@ Partial Public Class UserLibrary
         End If
 
         id = returnID("SELECT ID FROM AllConstructionsbyCategory_User WHERE CONSTRUCTION = '" & SqlText(ComboBox1.Text) & "'", 1, "AllConstructionsbyCategory_User")
-        If id = "" Then
-            If Flag = 1 Then
-                MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf Flag = 2 Then
-                MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
-            Exit Sub
-        End If
+        If NotFound(id) Then Exit Sub
         ' Both the Greek and English labels map to the same TYPE-ENV code. An unmatched label
         ' writes 0.
         Select Case ComboBox2.Text
@@ -517,6 +503,19 @@ Partial Public Class UserLibrary
 
     End Function
 
+    ''' <summary>
+    ''' True when returnID found no record, after asking for one to be chosen.
+    ''' </summary>
+    Private Function NotFound(ByVal id As String) As Boolean
+        If id <> "" Then Return False
+        If Flag = 1 Then
+            MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf Flag = 2 Then
+            MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+        Return True
+    End Function
+
     Private Function SqlText(ByVal value As String) As String
         ' Doubles each single quote so the text stays inside a single-quoted SQL literal. For
         ' example, O'Neil becomes O''Neil.
@@ -551,14 +550,7 @@ Partial Public Class UserLibrary
         End If
 
         id = returnID("SELECT ID FROM AllGlazingsbyCategory_User WHERE GLAZING = '" & SqlText(ComboBox5.Text) & "'", 3, "AllGlazingsbyCategory_User")
-        If id = "" Then
-            If Flag = 1 Then
-                MessageBox.Show("Παρακαλώ επιλέξτε κατασκευή", "Επιλογή κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf Flag = 2 Then
-                MessageBox.Show("Please select construction", "Construction selection", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
-            Exit Sub
-        End If
+        If NotFound(id) Then Exit Sub
         ' An unmatched coating label writes COATING_ID 0.
         Select Case ComboBox6.Text
             Case "Καθαρό", "Uncoated, clear", "Uncoated, Clear"

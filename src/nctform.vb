@@ -189,7 +189,9 @@ Public Class nctform
                         End If
 
                     Catch ex As Exception
-                        SkipRow(ex)
+                        ' A value that can't be read leaves the row out and drops its parameters.
+                        UserLibrary.cmd.Dispose()
+                        UserLibrary.ShowError(ex)
                         Continue For
                     End Try
                     all = True
@@ -255,7 +257,9 @@ Public Class nctform
 
                         If Not UserLibrary.myConn(constringa, ds, 3) Then Continue For
                     Catch ex As Exception
-                        SkipRow(ex)
+                        ' A value that can't be read leaves the row out and drops its parameters.
+                        UserLibrary.cmd.Dispose()
+                        UserLibrary.ShowError(ex)
                         Continue For
                     End Try
                     all = True
@@ -299,19 +303,6 @@ Public Class nctform
             End If
         End If
 
-    End Sub
-
-    ''' <summary>
-    ''' A ticked row with a value that can't be read is left out: its parameters are dropped and
-    ''' the error is shown.
-    ''' </summary>
-    Private Sub SkipRow(ByVal ex As Exception)
-        UserLibrary.cmd.Dispose()
-        If UserLibrary.Flag = 1 Then
-            MsgBox("Σφάλμα: " & ex.Message)
-        ElseIf UserLibrary.Flag = 2 Then
-            MsgBox("Error: " & ex.Message)
-        End If
     End Sub
 
     Private Sub nctform_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

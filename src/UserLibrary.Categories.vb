@@ -1,10 +1,7 @@
-Imports Microsoft.Office.Interop.Excel
 Imports System
 Imports System.Data
-Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Drawing
 Imports System.Windows.Forms
-Imports System.Data.OleDb
 Partial Public Class UserLibrary
     Inherits System.Windows.Forms.Form
 

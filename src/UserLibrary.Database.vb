@@ -1,7 +1,4 @@
-Imports System.Drawing.Printing
-Imports System.Data.SqlClient
 Imports System.Data.OleDb
-Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class UserLibrary
 
     Inherits System.Windows.Forms.Form

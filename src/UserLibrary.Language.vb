@@ -1,5 +1,3 @@
-Imports Microsoft.Office.Interop
-Imports System.Data.SqlClient
 Partial Public Class UserLibrary
     Inherits Form
 

@@ -1,9 +1,4 @@
 Imports System.Data
-Imports System.Data.OleDb
-Imports Excel = Microsoft.Office.Interop.Excel
-Imports System.Data.SqlClient
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Runtime.InteropServices.InvalidComObjectException
 Imports System.IO
 
 

@@ -37,7 +37,6 @@ Partial Public Class UserLibrary
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         Dim dset4 As DataSet
         Dim str As String, strr As String
-        Dim strarr(11) As String
         dset4 = New DataSet
 
         Dim strk As String = "Select * FROM Category  "
@@ -117,12 +116,9 @@ Partial Public Class UserLibrary
     End Sub
 
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
-        Dim dset6 = New DataSet
         Dim var As Integer, id As String, strr As String
-        Dim table As String = "category"
-        Dim image_id As Integer = 4
 
-        If validateFields(image_id) = False Then Exit Sub
+        If validateFields(4) = False Then Exit Sub
 
         strr = ComboBox8.Text
 

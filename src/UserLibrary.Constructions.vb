@@ -2,8 +2,6 @@ Imports System.IO
 Partial Public Class UserLibrary
     Inherits System.Windows.Forms.Form
 
-    Private tabno As Integer
-
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label17 As System.Windows.Forms.Label
@@ -18,7 +16,6 @@ Partial Public Class UserLibrary
         Dim SQLString As String
         Dim SQLString2 As String
         Dim existingConstructionID As String
-        Dim x(11) As String
         Dim tableName As String
         Dim i As Integer
         Dim m As DataSet = New DataSet
@@ -349,8 +346,6 @@ Partial Public Class UserLibrary
     'Function that populates the combo box with values
     Public Sub selectcombobox(ByVal combobox As ComboBox, ByVal sqlcomm As String)
 
-        Dim TableLength As Integer
-        Dim x(7) As String
         Dim m As DataSet = New DataSet
         Dim thisRow As DataRow
         Try
@@ -367,7 +362,6 @@ Partial Public Class UserLibrary
                 Next
                 ' -1 leaves no item selected after the reload.
                 combobox.SelectedIndex = -1
-                TableLength = combobox.Items.Count
             End If
         Catch ex As Exception
             ' Any failure here ends as a message box rather than an exception passed to the
@@ -430,8 +424,6 @@ Partial Public Class UserLibrary
         Dim descr As String
         descr = "Select * from description  , AllConstructionsbyCategory_User  where CONSTRUCTION = '" & ComboBox1.Text.Replace("'", "''") & "' and description.ConsdtructionID = AllConstructionsbyCategory_User.id  "
         myConn(sel, m, 1)
-        Dim length As Integer
-        length = m.Tables("AllConstructionsbyCategory_User").Rows.Count
 
 
         ' Values are appended per column, so if several rows share the name their values run

@@ -11,7 +11,6 @@ Partial Public Class UserLibrary
 
         Dim dataset1 As New DataSet
         Dim sqlcomand As String = ""
-        Dim temp(6) As String
 
 
         If x = 1 Then
@@ -216,7 +215,6 @@ Partial Public Class UserLibrary
         Dim sqlcommand As String
         Dim id As String
 
-        Dim temp(11) As String
 
         Dim dataset1 As New DataSet
 
@@ -323,7 +321,6 @@ Partial Public Class UserLibrary
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Dim sqlcommand As String
         Dim id As String
-        Dim temp(11) As String
         Dim thecase As Integer
         Dim dataset As New DataSet
         If createflag = True Then

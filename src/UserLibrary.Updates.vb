@@ -38,11 +38,9 @@ Partial Public Class UserLibrary
         Dim i As Integer
         constrow = New DataSet
         TextBox13.ResetText()
-        Dim countconstr As Integer
         Dim myQuery As String = "SELECT * FROM AllFrames_User WHERE FRAME = '" & SqlText(ComboBox14.Text) & "'"
         Dim myDesc As String = "SELECT * FROM Description, AllFrames_User WHERE FRAME = '" & SqlText(ComboBox14.Text) & "' AND Description.FrameID = AllFrames_User.ID  "
         myConn(myQuery, constrow, 2)
-        countconstr = constrow.Tables("AllFrames_User").Rows.Count
         For Each row As DataRow In constrow.Tables("AllFrames_User").Rows
             For i = 0 To constrow.Tables("AllFrames_User").Columns.Count - 1
                 ' Values are appended with &=, so each slot holds that column's value only when
@@ -150,11 +148,9 @@ Partial Public Class UserLibrary
         Dim myArr(12) As String
         Dim i As Integer
         constrow = New DataSet
-        Dim countconstr As Integer
         Dim myQuery As String = "SELECT * from  AllGlazingsbyCategory_User   where GLAZING = '" & SqlText(ComboBox5.Text) & "'"
         Dim myDesc As String = "Select * from description  , AllGlazingsbyCategory_User where GLAZING = '" & SqlText(ComboBox5.Text) & "' and description.GlassID = AllGlazingsbyCategory_User.id  "
         myConn(myQuery, constrow, 3)
-        countconstr = constrow.Tables("AllGlazingsbyCategory_User").Rows.Count
         For Each row As DataRow In constrow.Tables("AllGlazingsbyCategory_User").Rows
             For i = 0 To constrow.Tables("AllGlazingsbyCategory_User").Columns.Count - 1
                 myArr(i) &= row(i).ToString
@@ -248,9 +244,7 @@ Partial Public Class UserLibrary
 
     End Sub
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
-        Dim browseflag As Boolean
-        browseflag = True
-        browsing(TextBox10, "nct", Button13, browseflag)
+        browsing(TextBox10, "nct", Button13, True)
 
     End Sub
     ''' <summary>
@@ -325,9 +319,7 @@ Partial Public Class UserLibrary
         End Using
     End Sub
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
-        Dim browseflag As Boolean
-        browseflag = True
-        browsing(TextBox11, "mdb", Button14, browseflag)
+        browsing(TextBox11, "mdb", Button14, True)
     End Sub
 
     ''' <summary>
@@ -372,16 +364,11 @@ Partial Public Class UserLibrary
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        Dim constrow As DataSet
-        constrow = New DataSet
-        Dim myQuery As String = "Select *  FROM AllFrames_User  "
-        Dim tablename As String = "AllFrames_User"
-        Dim datasetnum As Integer = 2
         Dim id, updateFrametoFrame, updateDescription As String
         Dim materialID As Integer
 
         ' Nothing is written if validation fails.
-        If validateFields(datasetnum) = False Then
+        If validateFields(2) = False Then
             Exit Sub
         End If
         ' returnID gives an empty string when no frame has this name, and then nothing is written.
@@ -428,13 +415,10 @@ Partial Public Class UserLibrary
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim constrow As DataSet
         constrow = New DataSet
-        Dim myQuery As String = "Select * FROM AllConstructionsbyCategory_User  "
-        Dim tablename As String = "AllConstructionsbyCategory_User"
-        Dim datasetnum As Integer = 1
         Dim id, updateConstrutionStr, updateDescription As String
         Dim CLCst As Integer
         Dim ENVTypeID As Integer
-        If validateFields(datasetnum) = False Then
+        If validateFields(1) = False Then
             Exit Sub
         End If
 
@@ -539,13 +523,10 @@ Partial Public Class UserLibrary
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim constrow As DataSet
         constrow = New DataSet
-        Dim myQuery As String = "Select * FROM AllGlazingsbyCategory_User  "
-        Dim tablename As String = "AllGlazingsbyCategory_User"
-        Dim datasetnum As Integer = 3
         Dim id, updateConstrutionStr, updateDescription As String
         Dim GlassTypeID As Integer
         ' Nothing is written if validation fails.
-        If validateFields(datasetnum) = False Then
+        If validateFields(3) = False Then
             Exit Sub
         End If
 
@@ -589,9 +570,7 @@ Partial Public Class UserLibrary
         End
     End Sub
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim browseflag As Boolean
-        browseflag = True
-        browsing(TextBox10, "inp", Button14, browseflag)
+        browsing(TextBox10, "inp", Button14, True)
     End Sub
 
 

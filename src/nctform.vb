@@ -99,8 +99,6 @@ Public Class nctform
         result = New String(DataGridView1.Rows.Count, DataGridView1.Columns.Count) {}
         result2 = New String(DataGridView2.Rows.Count, DataGridView2.Columns.Count) {}
         Dim j As Integer
-        Dim del1 = 1
-        Dim del2 = 3
         Dim descr As String
         Dim checkavail As Boolean = False
 
@@ -126,7 +124,7 @@ Public Class nctform
                 Next
                 ' Rows are inserted only when this returns True, so True is the "not yet in the
                 ' library" case. The lookup uses the construction name in column 1.
-                Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllConstructionsbyCategory_User", result(i, 1), constring1, del1, 2)
+                Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllConstructionsbyCategory_User", result(i, 1), constring1, 1, 2)
 
 
                 If iffexist = True Then
@@ -218,7 +216,7 @@ Public Class nctform
                 Next
                 ' Glazings are matched by the name in column 6, which is also the value stored as
                 ' GLAZING.
-                Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllGlazingsbyCategory_User", result2(i2, 6), constring2, del2, 1)
+                Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllGlazingsbyCategory_User", result2(i2, 6), constring2, 3, 1)
                 If iffexist = True Then
                     Dim addnewcomm As String
                     Try

@@ -8,14 +8,14 @@ Partial Public Class UserLibrary
 #Region "Category"
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
-        Dim dset4 = New DataSet
-        Dim str As String
+        Dim dataset = New DataSet
+        Dim sqlcommand As String
 
         If ComboBox4.SelectedIndex > -1 Then 'Αν εχει γινει επιλογη
             ' Quotes are doubled so names with an apostrophe still match; every row with this name
             ' is removed.
-            str = "DELETE  FROM Category where CatName = '" & ComboBox4.Text.Replace("'", "''") & "'"
-            myConn(str, dset4, 9)
+            sqlcommand = "DELETE  FROM Category where CatName = '" & ComboBox4.Text.Replace("'", "''") & "'"
+            myConn(sqlcommand, dataset, 9)
             If Flag = 1 Then
                 MsgBox("Η Κατηγορία έχει διαγραφεί")
             ElseIf Flag = 2 Then
@@ -35,11 +35,11 @@ Partial Public Class UserLibrary
     End Sub
 
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
-        Dim dset4 As DataSet
-        Dim str As String, strr As String
-        dset4 = New DataSet
+        Dim dataset As DataSet
+        Dim sqlcommand As String, envTypeName As String
+        dataset = New DataSet
 
-        Dim strk As String = "Select * FROM Category  "
+        Dim sqlcmd As String = "Select * FROM Category  "
         Dim table As String = "Category"
 
         ' A set createflag uses up this click: it is cleared and only the fields are reset, with
@@ -51,33 +51,33 @@ Partial Public Class UserLibrary
                 Exit Sub
             End If
 
-            If CheckIfsame(dset4, table, TextBox19.Text, strk, 9, 1) = False Then Exit Sub
+            If CheckIfsame(dataset, table, TextBox19.Text, sqlcmd, 9, 1) = False Then Exit Sub
 
 
-            str = "insert into Category (CatName,ENVTYPE)values (@CatName,@ENVTYPE)"
+            sqlcommand = "insert into Category (CatName,ENVTYPE)values (@CatName,@ENVTYPE)"
 
 
             ' OleDb binds parameters by position, so this must be added before @ENVTYPE to match
             ' the VALUES order.
             cmd.Parameters.AddWithValue("@CatName", TextBox19.Text)
 
-            strr = ComboBox8.Text
+            envTypeName = ComboBox8.Text
 
             ' Greek and English labels map to the same code: Wall 1, Roof 2, Floor 3, Door 4. Any
             ' other text is stored as 0, as the update does.
-            If strr = "Τοίχος" Or strr = "Wall" Then
+            If envTypeName = "Τοίχος" Or envTypeName = "Wall" Then
                 cmd.Parameters.AddWithValue("@ENVTYPE", 1)
-            ElseIf strr = "Οροφή" Or strr = "Roof" Then
+            ElseIf envTypeName = "Οροφή" Or envTypeName = "Roof" Then
                 cmd.Parameters.AddWithValue("@ENVTYPE", 2)
-            ElseIf strr = "Δάπεδο" Or strr = "Floor" Then
+            ElseIf envTypeName = "Δάπεδο" Or envTypeName = "Floor" Then
                 cmd.Parameters.AddWithValue("@ENVTYPE", 3)
-            ElseIf strr = "Πόρτα" Or strr = "Door" Then
+            ElseIf envTypeName = "Πόρτα" Or envTypeName = "Door" Then
                 cmd.Parameters.AddWithValue("@ENVTYPE", 4)
             Else
                 cmd.Parameters.AddWithValue("@ENVTYPE", 0)
             End If
 
-            myConn(str, dset4, 9)
+            myConn(sqlcommand, dataset, 9)
             If Flag = 1 Then
                 MessageBox.Show("Έχετε προσθέσει νέα Κατηγορία", "Προσθήκη Κατηγορίας", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf Flag = 2 Then
@@ -94,43 +94,43 @@ Partial Public Class UserLibrary
     ''' Loads the chosen category into the fields and lists its constructions in DataGridView1.
     ''' </summary>
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
-        Dim dset4 As New DataSet
-        Dim dset5 As New DataSet
+        Dim dataset As New DataSet
+        Dim constructions As New DataSet
         Dim envtype As Integer
 
         cmd.Parameters.AddWithValue("@CatName", ComboBox4.Text)
-        myConn("SELECT * FROM Category WHERE CatName = @CatName", dset4, 9)
-        If dset4.Tables("Category").Rows.Count <> 0 Then
-            TextBox19.Text = dset4.Tables("Category").Rows(0)(1).ToString
-            envtype = Val(dset4.Tables("Category").Rows(0)(2).ToString)
+        myConn("SELECT * FROM Category WHERE CatName = @CatName", dataset, 9)
+        If dataset.Tables("Category").Rows.Count <> 0 Then
+            TextBox19.Text = dataset.Tables("Category").Rows(0)(1).ToString
+            envtype = Val(dataset.Tables("Category").Rows(0)(2).ToString)
             ' ComboBox8 lists Wall, Roof, Floor and Door in the current language, so ENVTYPE 1 to 4
             ' picks its label.
             If envtype >= 1 And envtype <= 4 Then ComboBox8.Text = ComboBox8.Items(envtype - 1)
         End If
 
         cmd.Parameters.AddWithValue("@CATEGORY", ComboBox4.Text)
-        myConn("SELECT CONSTRUCTION, U_VALUE FROM AllConstructionsbyCategory_User WHERE CATEGORY = @CATEGORY", dset5, 1)
-        DataGridView1.DataSource = dset5.Tables("AllConstructionsbyCategory_User")
+        myConn("SELECT CONSTRUCTION, U_VALUE FROM AllConstructionsbyCategory_User WHERE CATEGORY = @CATEGORY", constructions, 1)
+        DataGridView1.DataSource = constructions.Tables("AllConstructionsbyCategory_User")
 
         createflag = True
     End Sub
 
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
-        Dim var As Integer, id As String, strr As String
+        Dim envType As Integer, id As String, envTypeName As String
 
         If validateFields(4) = False Then Exit Sub
 
-        strr = ComboBox8.Text
+        envTypeName = ComboBox8.Text
 
-        ' Any other label leaves var at 0, which is written as ENVTYPE.
-        If strr = "Τοίχος" Or strr = "Wall" Then
-            var = 1
-        ElseIf strr = "Οροφή" Or strr = "Roof" Then
-            var = 2
-        ElseIf strr = "Δάπεδο" Or strr = "Floor" Then
-            var = 3
-        ElseIf strr = "Πόρτα" Or strr = "Door" Then
-            var = 4
+        ' Any other label leaves envType at 0, which is written as ENVTYPE.
+        If envTypeName = "Τοίχος" Or envTypeName = "Wall" Then
+            envType = 1
+        ElseIf envTypeName = "Οροφή" Or envTypeName = "Roof" Then
+            envType = 2
+        ElseIf envTypeName = "Δάπεδο" Or envTypeName = "Floor" Then
+            envType = 3
+        ElseIf envTypeName = "Πόρτα" Or envTypeName = "Door" Then
+            envType = 4
         End If
 
         ' The row is found by its current name before the rename. With no such row nothing is
@@ -145,8 +145,8 @@ Partial Public Class UserLibrary
             Exit Sub
         End If
 
-        Dim str As String = "UPDATE category SET Catname = '" & TextBox19.Text.Replace("'", "''") & "', ENVTYPE = " & var & " WHERE  category.ID = " & CInt(id) & ""
-        myConn(str, datasetsearch, 9)
+        Dim sqlcommand As String = "UPDATE category SET Catname = '" & TextBox19.Text.Replace("'", "''") & "', ENVTYPE = " & envType & " WHERE  category.ID = " & CInt(id) & ""
+        myConn(sqlcommand, datasetsearch, 9)
 
         Call UpdateMessage(ComboBox4, TextBox19)
 

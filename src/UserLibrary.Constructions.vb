@@ -295,9 +295,9 @@ Partial Public Class UserLibrary
 
     'fill combobox with constructions from database
     Private Sub ComboBox5_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox5.MouseHover
-        Dim SQLString4 As String
-        SQLString4 = "SELECT  GLAZING FROM AllGlazingsbyCategory_User  "
-        selectcombobox(ComboBox5, SQLString4)
+        Dim SQLString As String
+        SQLString = "SELECT  GLAZING FROM AllGlazingsbyCategory_User  "
+        selectcombobox(ComboBox5, SQLString)
 
     End Sub
 
@@ -503,7 +503,7 @@ Partial Public Class UserLibrary
     ''' End stops the whole application at once, not just this window, and the form closing events
     ''' are not raised.
     ''' </summary>
-    Private Sub Button4_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
         End
     End Sub
     ''' <summary>
@@ -527,26 +527,26 @@ Partial Public Class UserLibrary
     End Sub
 
 
-    Public Sub HelpFileLanguage(ByVal path As String, ByVal path4 As String)
+    Public Sub HelpFileLanguage(ByVal hlpPath As String, ByVal cntPath As String)
 
-        Dim path3 As String = App_Path() & "iSBEM.hlp"
-        Dim path5 As String = App_Path() & "iSBEM.cnt"
+        Dim hlpCopy As String = App_Path() & "iSBEM.hlp"
+        Dim cntCopy As String = App_Path() & "iSBEM.cnt"
 
         ' Delete the files if they exist.
         Try
 
             ' File.Delete does nothing when the file is missing, so the first copy below never
             ' meets an existing target.
-            File.Delete(path3)
-            File.Delete(path5)
+            File.Delete(hlpCopy)
+            File.Delete(cntCopy)
 
             'Copy the files
-            File.Copy(path, path3)
-            File.Copy(path4, path5)
+            File.Copy(hlpPath, hlpCopy)
+            File.Copy(cntPath, cntCopy)
 
             ' Copy the files again and overwrite them
-            File.Copy(path, path3, True)
-            File.Copy(path4, path5, True)
+            File.Copy(hlpPath, hlpCopy, True)
+            File.Copy(cntPath, cntCopy, True)
 
             Console.WriteLine("The second Copy operation succeeded, " & _
                  "which was expected.")

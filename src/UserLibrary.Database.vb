@@ -35,12 +35,12 @@ Partial Public Class UserLibrary
                 strConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TextBox11.Text
 
             Case 3
-                'work on string2 (set folder path for the files)
-                Dim string2 As String = ListBox1.Items(0).ToString.Substring(0, ListBox1.Items(0).ToString.LastIndexOf("\"))
+                'set the folder path for the files
+                Dim folder As String = ListBox1.Items(0).ToString.Substring(0, ListBox1.Items(0).ToString.LastIndexOf("\"))
                 ' The text driver takes the folder as its data source, and the query names the
                 ' file. Example: "C:\data\a.txt" becomes "C:\data". HDR=No makes the first line a
                 ' data row.
-                strConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & string2 & ";Extended Properties=""Text;HDR=No;FMT=Delimited"""
+                strConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & ";Extended Properties=""Text;HDR=No;FMT=Delimited"""
 
         End Select
 
@@ -132,17 +132,17 @@ Partial Public Class UserLibrary
     Function getFileName(ByVal szPath) As String
 
         'separate the path into file name parts based on backslash
-        Dim str() As String
-        str = szPath.Split("\"c)
+        Dim parts() As String
+        parts = szPath.Split("\"c)
 
         'return just the file name
-        Return str(str.Length - 1)
+        Return parts(parts.Length - 1)
 
     End Function
 #End Region
 
 
-#Region " Report Design "
+#Region " Controls "
     Friend WithEvents Button13 As System.Windows.Forms.Button
     Friend WithEvents Button14 As System.Windows.Forms.Button
     Friend WithEvents Button15 As System.Windows.Forms.Button

@@ -33,16 +33,16 @@ Partial Public Class UserLibrary
     Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
 
     Private Sub ComboBox14_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox14.SelectedIndexChanged
-        Dim constrow As DataSet
+        Dim dataset As DataSet
         Dim myArr(12) As String
         Dim i As Integer
-        constrow = New DataSet
+        dataset = New DataSet
         TextBox13.ResetText()
         Dim myQuery As String = "SELECT * FROM AllFrames_User WHERE FRAME = '" & SqlText(ComboBox14.Text) & "'"
         Dim myDesc As String = "SELECT * FROM Description, AllFrames_User WHERE FRAME = '" & SqlText(ComboBox14.Text) & "' AND Description.FrameID = AllFrames_User.ID  "
-        myConn(myQuery, constrow, 2)
-        For Each row As DataRow In constrow.Tables("AllFrames_User").Rows
-            For i = 0 To constrow.Tables("AllFrames_User").Columns.Count - 1
+        myConn(myQuery, dataset, 2)
+        For Each row As DataRow In dataset.Tables("AllFrames_User").Rows
+            For i = 0 To dataset.Tables("AllFrames_User").Columns.Count - 1
                 ' Values are appended with &=, so each slot holds that column's value only when
                 ' exactly one row matches. With no match the slots stay Nothing. myArr has 13
                 ' slots (0 to 12), so the table may have at most 13 columns.
@@ -92,9 +92,9 @@ Partial Public Class UserLibrary
         TextBox12.Text = myArr(2)
         ' The same DataSet now also receives the Description table. Only the first description row
         ' is shown, from its second column.
-        myConn(myDesc, constrow, 5)
-        If constrow.Tables("Description").Rows.Count <> 0 Then
-            TextBox13.Text = constrow.Tables("Description").Rows(0)(1)
+        myConn(myDesc, dataset, 5)
+        If dataset.Tables("Description").Rows.Count <> 0 Then
+            TextBox13.Text = dataset.Tables("Description").Rows(0)(1)
         Else
             TextBox13.Text = ""
         End If
@@ -103,9 +103,9 @@ Partial Public Class UserLibrary
 
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim constrow As DataSet
+        Dim dataset As DataSet
         Dim deleteStr As String
-        constrow = New DataSet
+        dataset = New DataSet
         Dim myDesc As String
         ' Only a list selection counts. Text typed into ComboBox5 without selecting an item shows
         ' the prompt instead.
@@ -115,8 +115,8 @@ Partial Public Class UserLibrary
             ' the glazing row. If the glazing were deleted first, its descriptions could no longer
             ' be matched.
             myDesc = "DELETE  FROM description where  exists (Select * from AllGlazingsbyCategory_User where GLAZING = '" & SqlText(ComboBox5.Text) & "'  and description.GlassID = AllGlazingsbyCategory_User.id)"
-            myConn(myDesc, constrow, 5)
-            myConn(deleteStr, constrow, 3)
+            myConn(myDesc, dataset, 5)
+            myConn(deleteStr, dataset, 3)
 
             If Flag = 1 Then
                 MsgBox("Η κατασκευή έχει διαγραφεί")
@@ -144,15 +144,15 @@ Partial Public Class UserLibrary
 
     End Sub
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
-        Dim constrow As DataSet
+        Dim dataset As DataSet
         Dim myArr(12) As String
         Dim i As Integer
-        constrow = New DataSet
+        dataset = New DataSet
         Dim myQuery As String = "SELECT * from  AllGlazingsbyCategory_User   where GLAZING = '" & SqlText(ComboBox5.Text) & "'"
         Dim myDesc As String = "Select * from description  , AllGlazingsbyCategory_User where GLAZING = '" & SqlText(ComboBox5.Text) & "' and description.GlassID = AllGlazingsbyCategory_User.id  "
-        myConn(myQuery, constrow, 3)
-        For Each row As DataRow In constrow.Tables("AllGlazingsbyCategory_User").Rows
-            For i = 0 To constrow.Tables("AllGlazingsbyCategory_User").Columns.Count - 1
+        myConn(myQuery, dataset, 3)
+        For Each row As DataRow In dataset.Tables("AllGlazingsbyCategory_User").Rows
+            For i = 0 To dataset.Tables("AllGlazingsbyCategory_User").Columns.Count - 1
                 myArr(i) &= row(i).ToString
             Next
         Next
@@ -234,9 +234,9 @@ Partial Public Class UserLibrary
         End Select
         TextBox2.Text = myArr(6)
         TextBox4.Text = myArr(4)
-        myConn(myDesc, constrow, 5)
-        If constrow.Tables("Description").Rows.Count <> 0 Then
-            TextBox6.Text = constrow.Tables("Description").Rows(0)(1)
+        myConn(myDesc, dataset, 5)
+        If dataset.Tables("Description").Rows.Count <> 0 Then
+            TextBox6.Text = dataset.Tables("Description").Rows(0)(1)
         Else
             TextBox6.Text = ""
         End If
@@ -413,10 +413,10 @@ Partial Public Class UserLibrary
 
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim constrow As DataSet
-        constrow = New DataSet
-        Dim id, updateConstrutionStr, updateDescription As String
-        Dim CLCst As Integer
+        Dim dataset As DataSet
+        dataset = New DataSet
+        Dim id, updateConstructionStr, updateDescription As String
+        Dim metalCladding As Integer
         Dim ENVTypeID As Integer
         If validateFields(1) = False Then
             Exit Sub
@@ -441,27 +441,27 @@ Partial Public Class UserLibrary
         If CheckBox1.Checked = True Then
             ' A checked box is written as -1 and an unchecked one as 0, matching the True/False
             ' values of an Access Yes/No field.
-            CLCst = -1
+            metalCladding = -1
         Else
-            CLCst = 0
+            metalCladding = 0
         End If
 
         ' Str writes the numbers with a point whatever the culture, as SQL reads them.
-        updateConstrutionStr = "UPDATE AllConstructionsbyCategory_User" _
+        updateConstructionStr = "UPDATE AllConstructionsbyCategory_User" _
                         & " SET CONSTRUCTION = '" & SqlText(TextBox1.Text) & "'," _
                         & " CATEGORY = '" & SqlText(ComboBox3.Text) & "'," _
                        & " U_VALUE = " & Str(CDbl(TextBox4.Text)) & "," _
                         & " [TYPE-ENV] = " & ENVTypeID & "," _
                         & " CM1 = " & Str(CDbl(TextBox2.Text)) & "," _
                         & " CM2 = " & Str(CDbl(TextBox2.Text)) & "," _
-                        & " [METAL-CLADDING] = " & CLCst & "" _
+                        & " [METAL-CLADDING] = " & metalCladding & "" _
                         & "  WHERE  AllConstructionsbyCategory_User.ID = " & CInt(id) & ""
-        myConn(updateConstrutionStr, constrow, 1)
+        myConn(updateConstructionStr, dataset, 1)
 
         ' The link column is named ConsdtructionID here and must match the Description table as
         ' spelled.
         updateDescription = "UPDATE Description SET Description = '" & SqlText(TextBox3.Text) & "' WHERE ConsdtructionID = " & CInt(id) & ""
-        myConn(updateDescription, constrow, 5)
+        myConn(updateDescription, dataset, 5)
         UpdateMessage(ComboBox1, TextBox1)
     End Sub
     ''' <summary>
@@ -521,10 +521,10 @@ Partial Public Class UserLibrary
         cmb.Items.Clear()
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Dim constrow As DataSet
-        constrow = New DataSet
-        Dim id, updateConstrutionStr, updateDescription As String
-        Dim GlassTypeID As Integer
+        Dim dataset As DataSet
+        dataset = New DataSet
+        Dim id, updateGlazingStr, updateDescription As String
+        Dim coatingID As Integer
         ' Nothing is written if validation fails.
         If validateFields(3) = False Then
             Exit Sub
@@ -535,26 +535,26 @@ Partial Public Class UserLibrary
         ' An unmatched coating label writes COATING_ID 0.
         Select Case ComboBox6.Text
             Case "Καθαρό", "Uncoated, clear", "Uncoated, Clear"
-                GlassTypeID = 1
+                coatingID = 1
             Case "Σκιασμένο", "σκιασμένο", "Tinted"
-                GlassTypeID = 2
+                coatingID = 2
             Case "Ανακλώμενο", "Reflectance, low-emissivity", "Ανάκλαση", "Reflectance, low emissivity"
-                GlassTypeID = 3
+                coatingID = 3
         End Select
 
         ' Str writes the numbers with a point whatever the culture, as SQL reads them.
-        updateConstrutionStr = "UPDATE AllGlazingsbyCategory_User" _
+        updateGlazingStr = "UPDATE AllGlazingsbyCategory_User" _
                         & " SET GLAZING = '" & SqlText(TextBox8.Text) & "'," _
                         & " U_VALUE = " & Str(CDbl(TextBox5.Text)) & "," _
                        & " TOT_SOL_TRANS = " & Str(CDbl(TextBox7.Text)) & "," _
                         & " LIG_SOL_TRANS = " & Str(CDbl(TextBox9.Text)) & "," _
-                        & " COATING = '" & SqlText(ComboBox6.Text) & "', COATING_ID = " & GlassTypeID & "," _
+                        & " COATING = '" & SqlText(ComboBox6.Text) & "', COATING_ID = " & coatingID & "," _
                         & " CATEGORY = '" & SqlText(ComboBox7.Text) & "'" _
                         & " WHERE  AllGlazingsbyCategory_User.ID = " & CInt(id) & ""
-        myConn(updateConstrutionStr, constrow, 3)
+        myConn(updateGlazingStr, dataset, 3)
 
         updateDescription = "UPDATE Description SET Description = '" & SqlText(TextBox6.Text) & "' WHERE GlassID = " & CInt(id) & ""
-        myConn(updateDescription, constrow, 5)
+        myConn(updateDescription, dataset, 5)
         UpdateMessage(ComboBox5, TextBox8)
     End Sub
     ''' <summary>

@@ -10,11 +10,11 @@ Public Class nctform
     ''' All columns are made read-only except column 0, so the tick box is the only cell the user
     ''' can edit.
     ''' </summary>
-    Public Sub filldatagridview(ByVal datagridviews As DataGridView, ByVal sqlcomm As String, ByVal tables As String, ByVal testcase As Integer)
+    Public Sub filldatagridview(ByVal datagridviews As DataGridView, ByVal sqlcomm As String, ByVal tables As String, ByVal thecase As Integer)
 
         Dim ds As New DataSet
         Dim bs As New BindingSource()
-        Call UserLibrary.myConn(sqlcomm, ds, testcase)
+        Call UserLibrary.myConn(sqlcomm, ds, thecase)
 
         bs.DataSource = ds.Tables(tables)
         datagridviews.DataSource = bs
@@ -57,7 +57,7 @@ Public Class nctform
     ''' Closing the form deletes the file at UserLibrary.strto and clears the owner's buttons and
     ''' text boxes. Button4 repeats the same steps before disposing the form.
     ''' </summary>
-    Private Sub PhoneForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub nctform_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         If File.Exists(UserLibrary.strto) Then ' Then, delete it.
 
@@ -86,7 +86,7 @@ Public Class nctform
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        Dim all As Boolean = False
+        Dim added As Boolean = False
 
         Dim col As New DataGridViewColumn
 
@@ -99,21 +99,21 @@ Public Class nctform
         result = New String(DataGridView1.Rows.Count, DataGridView1.Columns.Count) {}
         result2 = New String(DataGridView2.Rows.Count, DataGridView2.Columns.Count) {}
         Dim j As Integer
-        Dim descr As String
-        Dim checkavail As Boolean = False
+        Dim newID As String
+        Dim ticked As Boolean = False
 
-        Dim constring1 As String = "Select * FROM AllConstructionsbyCategory_User  "
+        Dim selectConstructions As String = "Select * FROM AllConstructionsbyCategory_User  "
 
-        Dim constring100 As String = "Select * FROM Category  "
+        Dim selectCategories As String = "Select * FROM Category  "
 
-        Dim constring2 As String = "Select * FROM AllGlazingsbyCategory_User  "
+        Dim selectGlazings As String = "Select * FROM AllGlazingsbyCategory_User  "
 
         For Each row In DataGridView1.Rows
             Dim boolval As Boolean
             boolval = CBool(row.Cells("selection").Value)
 
             If boolval = True Then
-                checkavail = True
+                ticked = True
                 j = 0
                 For Each col In DataGridView1.Columns
                     ' Column 0 is the Selection tick box, so result(i, 0) holds the tick and the
@@ -124,20 +124,20 @@ Public Class nctform
                 Next
                 ' Rows are inserted only when this returns True, so True is the "not yet in the
                 ' library" case. The lookup uses the construction name in column 1.
-                Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllConstructionsbyCategory_User", result(i, 1), constring1, 1, 2)
+                Dim isNew As Boolean = UserLibrary.CheckIfsame(ds, "AllConstructionsbyCategory_User", result(i, 1), selectConstructions, 1, 2)
 
 
-                If iffexist = True Then
+                If isNew = True Then
 
                     Dim addnewcomm As String
 
                     Try
 
 
-                        Dim constring1a As String = "insert into AllConstructionsbyCategory_User (CONSTRUCTION,U_VALUE,CATEGORY,[TYPE-ENV],CM1,CM2,[METAL-CLADDING]) Values (@CONSTRUCTION,@UVALUE,@CATEGORY,@TYPEENV,@CM1,@CM2,@METALCLADDING)"
+                        Dim insertConstruction As String = "insert into AllConstructionsbyCategory_User (CONSTRUCTION,U_VALUE,CATEGORY,[TYPE-ENV],CM1,CM2,[METAL-CLADDING]) Values (@CONSTRUCTION,@UVALUE,@CATEGORY,@TYPEENV,@CM1,@CM2,@METALCLADDING)"
 
                         ' Parameters go onto the shared UserLibrary.cmd in the same order as the
-                        ' placeholders in constring1a.
+                        ' placeholders in insertConstruction.
                         UserLibrary.cmd.Parameters.AddWithValue("@CONSTRUCTION", result(i, 1))
                         UserLibrary.cmd.Parameters.AddWithValue("@UVALUE", CType(result(i, 2), Double))
                         UserLibrary.cmd.Parameters.AddWithValue("@CATEGORY", result(i, 6))
@@ -167,11 +167,11 @@ Public Class nctform
                         End If
 
 
-                        If Not UserLibrary.myConn(constring1a, ds, 1) Then Continue For
+                        If Not UserLibrary.myConn(insertConstruction, ds, 1) Then Continue For
                         ' The category name in column 6 is added to Category only when this check
                         ' returns True, in the same way as the construction check.
-                        Dim categcheck As Boolean = UserLibrary.CheckIfsame(ds, "category", result(i, 6), constring100, 9, 1)
-                        If categcheck = True Then
+                        Dim isNewCategory As Boolean = UserLibrary.CheckIfsame(ds, "category", result(i, 6), selectCategories, 9, 1)
+                        If isNewCategory = True Then
 
 
                             ' Quotes are doubled, so a name like A'B becomes 'A''B' in the
@@ -187,16 +187,16 @@ Public Class nctform
                         UserLibrary.ShowError(ex)
                         Continue For
                     End Try
-                    all = True
+                    added = True
                     Dim check As String
                     check = "Select MAX(ID) from AllConstructionsbyCategory_User "
                     Call UserLibrary.myConn(check, ds, 1)
                     ' The new row's ID is taken as the highest ID, so this lookup must run after
                     ' the insert above.
-                    descr = ds.Tables("AllConstructionsbyCategory_User").Rows(0).Item(9)
+                    newID = ds.Tables("AllConstructionsbyCategory_User").Rows(0).Item(9)
                     addnewcomm = "insert into Description (Description,ConsdtructionID)values (@Description,@ConsdtructionID)"
                     UserLibrary.cmd.Parameters.AddWithValue("@Description", "")
-                    UserLibrary.cmd.Parameters.AddWithValue("@ConsdtructionID", descr)
+                    UserLibrary.cmd.Parameters.AddWithValue("@ConsdtructionID", newID)
                     Call UserLibrary.myConn(addnewcomm, ds, 5)
                     i = i + 1
                 End If
@@ -208,7 +208,7 @@ Public Class nctform
             boolval = CBool(row.Cells("selection1").Value)
 
             If boolval = True Then
-                checkavail = True
+                ticked = True
                 j = 0
                 For Each col In DataGridView2.Columns
                     result2(i2, j) = DataGridView2.Item(col.Name, row.Index).Value.ToString
@@ -216,13 +216,13 @@ Public Class nctform
                 Next
                 ' Glazings are matched by the name in column 6, which is also the value stored as
                 ' GLAZING.
-                Dim iffexist As Boolean = UserLibrary.CheckIfsame(ds, "AllGlazingsbyCategory_User", result2(i2, 6), constring2, 3, 1)
-                If iffexist = True Then
+                Dim isNew As Boolean = UserLibrary.CheckIfsame(ds, "AllGlazingsbyCategory_User", result2(i2, 6), selectGlazings, 3, 1)
+                If isNew = True Then
                     Dim addnewcomm As String
                     Try
 
 
-                        Dim constringa As String = "INSERT INTO AllGlazingsbyCategory_User(GLAZING,U_VALUE,TOT_SOL_TRANS,LIG_SOL_TRANS,DIR_SOL_TRANS , COATING, COATING_ID) Values (@GLAZING,@UVALUE,@TOTSOLTRANS,@LIGSOLTRANS,@DIRSOLTRANS, @COATING, @COATINGID)"
+                        Dim insertGlazing As String = "INSERT INTO AllGlazingsbyCategory_User(GLAZING,U_VALUE,TOT_SOL_TRANS,LIG_SOL_TRANS,DIR_SOL_TRANS , COATING, COATING_ID) Values (@GLAZING,@UVALUE,@TOTSOLTRANS,@LIGSOLTRANS,@DIRSOLTRANS, @COATING, @COATINGID)"
 
                         UserLibrary.cmd.Parameters.AddWithValue("@GLAZING", result2(i2, 6))
                         UserLibrary.cmd.Parameters.AddWithValue("@UVALUE", CType(result2(i2, 2), Double))
@@ -248,14 +248,14 @@ Public Class nctform
 
                         End Select
 
-                        If Not UserLibrary.myConn(constringa, ds, 3) Then Continue For
+                        If Not UserLibrary.myConn(insertGlazing, ds, 3) Then Continue For
                     Catch ex As Exception
                         ' A value that can't be read leaves the row out and drops its parameters.
                         UserLibrary.cmd.Dispose()
                         UserLibrary.ShowError(ex)
                         Continue For
                     End Try
-                    all = True
+                    added = True
 
                     Dim check As String
 
@@ -263,19 +263,19 @@ Public Class nctform
                     Call UserLibrary.myConn(check, ds, 3)
                     ' As with constructions, the highest ID is read after the insert, so the empty
                     ' description links to the newest glazing.
-                    descr = ds.Tables("AllGlazingsbyCategory_User").Rows(0).Item(10)
+                    newID = ds.Tables("AllGlazingsbyCategory_User").Rows(0).Item(10)
 
                     addnewcomm = "insert into Description (Description,GlassID)values (@Description,@GlassID)"
                     UserLibrary.cmd.Parameters.AddWithValue("@Description", "")
-                    UserLibrary.cmd.Parameters.AddWithValue("@GlassID", descr)
+                    UserLibrary.cmd.Parameters.AddWithValue("@GlassID", newID)
                     Call UserLibrary.myConn(addnewcomm, ds, 5)
                     i2 = i2 + 1
                 End If
             End If
         Next
 
-        ' checkavail stays False only when no row in either grid is ticked.
-        If Not checkavail Then
+        ' ticked stays False only when no row in either grid is ticked.
+        If Not ticked Then
             ' Flag 1 shows Greek and Flag 2 shows English. Any other value shows no message.
             If UserLibrary.Flag = 1 Then
                 MessageBox.Show("Παρακαλώ επιλέξτε κατασκευές για εισαγωγή", "Προσθήκη κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -283,16 +283,16 @@ Public Class nctform
                 MessageBox.Show("Please select constructions to import", "Add Construction", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
-            ' all is set only when at least one ticked item was inserted. When every ticked item
+            ' added is set only when at least one ticked item was inserted. When every ticked item
             ' is rejected by the check or fails, no message is shown.
-            If all Then
+            If added Then
                 If UserLibrary.Flag = 1 Then
                     MessageBox.Show("Οι επιλεγμένες κατασκευές  έχουν προστεθεί στη βιβλιοθήκη κατασκευών", "Προσθήκη κατασκευής", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf UserLibrary.Flag = 2 Then
                     MessageBox.Show("The selected constructions  have been added to the constructions library", "Add Construction", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-                checkavail = False
-                all = False
+                ticked = False
+                added = False
             End If
         End If
 
